@@ -1,0 +1,3 @@
+Public Class waitngForm
+
+End Class
