@@ -1,5 +1,4 @@
 Imports System
-Imports System.Deployment
 Imports System.Drawing.Printing
 Imports Neodynamic.SDK.Barcode
 Imports System.Text.RegularExpressions
