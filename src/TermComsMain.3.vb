@@ -160,6 +160,7 @@ Partial Public Class TermComsMain
             Do
                 If qes.message(0, "TermComsDORLERIA, LOGIN", "ENTER   COMMUNITY NAME") = False Then
                     Me.Close()
+                    Exit Sub
                 End If
                 cmy = qes.commOut.ToUpper
                 usr = qes.userOut.ToUpper

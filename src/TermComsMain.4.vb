@@ -543,6 +543,7 @@ Partial Public Class TermComsMain
                         Exit Sub
                     End If
                 Else
+                    Double.TryParse(txtPay.Text, pay)
                     txtPay.Text = pay.ToString("N")
                     trx.pay = pay
                     ' If the refund text does not parse, trx.rfd is left at its default.

@@ -9,7 +9,7 @@ Public Class Harness
     Implements IDisposable
 
     Private Shared host As Program.Listener
-    Public ReadOnly Main As TermComsMain
+    Public Main As TermComsMain
     ''' <summary>The text of every prompt shown, in order.</summary>
     Public ReadOnly Prompts As New List(Of String)
     Private ReadOnly answers As New Queue(Of Action(Of Form))
@@ -30,7 +30,13 @@ Public Class Harness
         End If
         host.Data = Store.Load(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "seed.xml"))
         pump.Start()
-        If cmy IsNot Nothing Then Login(cmy, usr, pss)
+        If cmy Is Nothing Then Exit Sub
+        Login(cmy, usr, pss)
+        Start()
+    End Sub
+
+    ''' <summary>Creates and shows the main window, whose Load asks for the login.</summary>
+    Public Sub Start()
         Main = New TermComsMain()
         Main.Show()
         Application.DoEvents()
