@@ -29,6 +29,7 @@ Public Class Harness
             WebRequest.DefaultWebProxy = New WebProxy("127.0.0.1", 18765)
         End If
         host.Data = Store.Load(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "seed.xml"))
+        Global.TermComsDORLERIA.My.MySettings.Default.reportMode = "0"
         pump.Start()
         If cmy Is Nothing Then Exit Sub
         Login(cmy, usr, pss)

@@ -281,21 +281,21 @@ Public Class MainWindowTests
     Public Sub GetBetsWithEachFilter()
         Using h As New Harness()
             GetBets(h)
-            Assert.Equal("Transactions= 24", h.Main.labCount.Text)
+            Assert.Equal("Transactions= " & Harness.Data.tickets.Where(Function(t) t.org.StartsWith("IBN")).Count(), h.Main.labCount.Text)
             Assert.Equal("IBN:-  2026-12-14  thru  2026-12-16", h.Main.labT.Text)
             h.Main.txtTidx.Text = "GVA"
             h.Main.txtRacx.Text = "1"
             Harness.Click(h.Main.btnGetWagerDate)
-            Assert.Equal(Harness.Data.tickets.Where(Function(t) t.tid = "GVA" AndAlso t.rac = 1).Select(Function(t) t.tic), h.Main.lstTransactions.Items.Cast(Of String)())
+            Assert.Equal(Harness.Data.tickets.Where(Function(t) t.tid = "GVA" AndAlso t.rac = 1 AndAlso t.org.StartsWith("IBN")).Select(Function(t) t.tic), h.Main.lstTransactions.Items.Cast(Of String)())
             Harness.Click(h.Main.Button2)
             Harness.Click(h.Main.Button3)
             h.Main.txtSigx.Text = "SG03"
             Harness.Click(h.Main.btnGetWagerDate)
-            Assert.Equal(Harness.Data.tickets.Where(Function(t) t.sig = "SG03").Count(), h.Main.lstTransactions.Items.Count)
+            Assert.Equal(Harness.Data.tickets.Where(Function(t) t.sig = "SG03" AndAlso t.org.StartsWith("IBN")).Count(), h.Main.lstTransactions.Items.Count)
             Harness.Click(h.Main.Button1)
             h.Main.chkSettled.Checked = True
             Harness.Click(h.Main.btnGetWagerDate)
-            Assert.Equal(Harness.Data.tickets.Where(Function(t) t.flg = 3).Count(), h.Main.lstTransactions.Items.Count)
+            Assert.Equal(Harness.Data.tickets.Where(Function(t) t.flg = 3 AndAlso t.org.StartsWith("IBN")).Count(), h.Main.lstTransactions.Items.Count)
             h.SelectVenue("IBN Main", "North Bar", "North Bar 1")
             h.Main.chkSettled.Checked = False
             Harness.Click(h.Main.btnGetWagerDate)

@@ -208,9 +208,11 @@ Public Class Store
         Return "success"
     End Function
 
-    ''' <summary>Empty strings and 0 are no filter; flag 1 active, 2 resolved, 3 settled.</summary>
+    ''' <summary>The tickets of the called community (every one on the POST host); empty strings and
+    ''' 0 are no filter; flag 1 active, 2 resolved, 3 settled.</summary>
     Public Function GetEditTransactions(lid As Long, org As String, grp As String, sDt As String, eDt As String, tid As String, sig As String, race As Integer, flag As Integer, opt As String) As Trans
-        Dim found As transactioninfo() = tickets.Where(Function(t) (lid = 0 OrElse t.lid = lid) AndAlso (org = "" OrElse t.org = org) AndAlso (grp = "" OrElse t.grp = grp) AndAlso
+        Dim c As Cmy = FindCommunity(PathCommunity)
+        Dim found As transactioninfo() = tickets.Where(Function(t) (c Is Nothing OrElse c.org.Any(Function(o) o.org = t.org)) AndAlso (lid = 0 OrElse t.lid = lid) AndAlso (org = "" OrElse t.org = org) AndAlso (grp = "" OrElse t.grp = grp) AndAlso
             (sDt = "" OrElse String.CompareOrdinal(t.dat, sDt) >= 0) AndAlso (eDt = "" OrElse String.CompareOrdinal(t.dat, eDt) <= 0) AndAlso
             (tid = "" OrElse t.tid.Equals(tid, StringComparison.OrdinalIgnoreCase)) AndAlso (sig = "" OrElse t.sig = sig) AndAlso (race = 0 OrElse t.rac = race) AndAlso
             (flag = 0 OrElse t.flg = flag)).ToArray()
