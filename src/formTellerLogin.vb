@@ -15,8 +15,9 @@ Public Class formTellerLogin
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
         If lstVenues.SelectedIndex < 0 Then labResult.Text = "SELECT A VENUE" : Exit Sub
         Dim v As IBN.veninfo = cy.org(odx).grp(gdx).ven(lstVenues.SelectedIndex)
-        labResult.Text = wsd.AddPinMap(v.lid, txtAccount.Text.Trim, txtPin.Text.Trim)
-        If labResult.Text = "success" Then
+        Dim result As String = wsd.AddPinMap(v.lid, txtAccount.Text.Trim, txtPin.Text.Trim)
+        labResult.Text = result
+        If result = "success" Then
             v.acc = txtAccount.Text.Trim
             v.pin = txtPin.Text.Trim
         End If

@@ -55,8 +55,16 @@ Public Class Store
         Return communities.SelectMany(Function(c) c.org).FirstOrDefault(Function(o) o.org = name)
     End Function
 
+    Private Function Groups() As IEnumerable(Of grpinfo)
+        Return communities.SelectMany(Function(c) c.org).SelectMany(Function(o) o.grp)
+    End Function
+
     Private Function Venues() As IEnumerable(Of veninfo)
-        Return communities.SelectMany(Function(c) c.org).SelectMany(Function(o) o.grp).SelectMany(Function(g) g.ven)
+        Return Groups().SelectMany(Function(g) g.ven)
+    End Function
+
+    Private Function FindAccount(lid As Long) As accountClass
+        Return accounts.FirstOrDefault(Function(x) x.lid = lid)
     End Function
 
     Private Function FindVenue(lid As Long) As veninfo
@@ -116,7 +124,7 @@ Public Class Store
     Public Function GetBalance(lid As Long) As accountStatus
         Dim v As veninfo = FindVenue(lid)
         If v IsNot Nothing Then Return New accountStatus With {.exm = "success", .bal = v.bal}
-        Dim a As accountClass = accounts.FirstOrDefault(Function(x) x.lid = lid)
+        Dim a As accountClass = FindAccount(lid)
         If a IsNot Nothing Then Return New accountStatus With {.exm = "success", .bal = a.Balance}
         Return New accountStatus With {.exm = "ACCOUNT NOT FOUND " & lid}
     End Function
@@ -136,7 +144,7 @@ Public Class Store
     End Function
 
     Public Function DeleteVenue(lid As Long) As String
-        For Each g As grpinfo In communities.SelectMany(Function(c) c.org).SelectMany(Function(o) o.grp)
+        For Each g As grpinfo In Groups()
             If g.ven.Any(Function(v) v.lid = lid) Then
                 g.ven = g.ven.Where(Function(v) v.lid <> lid).ToArray()
                 Return "success"
@@ -243,7 +251,7 @@ Public Class Store
     End Function
 
     Public Function AccountInfoROS(lid As Long) As accountClass
-        Dim a As accountClass = accounts.FirstOrDefault(Function(x) x.lid = lid)
+        Dim a As accountClass = FindAccount(lid)
         If a Is Nothing Then Return New accountClass With {.exm = "NO ACCOUNT FOR LID " & lid}
         a.exm = "success"
         Return a
@@ -252,7 +260,7 @@ Public Class Store
     ''' <summary>Sets the account's field whose name starts with the one given, in any case; the
     ''' flags take 1 or 0.</summary>
     Public Function UpdateAccountROS(lid As Long, field As String, value As String) As String
-        Dim a As accountClass = accounts.FirstOrDefault(Function(x) x.lid = lid)
+        Dim a As accountClass = FindAccount(lid)
         If a Is Nothing Then Return "NO ACCOUNT FOR LID " & lid
         Dim p As Reflection.PropertyInfo = GetType(accountClass).GetProperties().FirstOrDefault(Function(x) x.Name.StartsWith(field, StringComparison.OrdinalIgnoreCase))
         If p Is Nothing Then Return "UNKNOWN FIELD " & field
@@ -271,7 +279,7 @@ Public Class Store
     Public Function AdjustAccount(lid As Long, amount As Double) As Double
         Dim v As veninfo = FindVenue(lid)
         If v IsNot Nothing Then v.bal += amount : Return v.bal
-        Dim a As accountClass = accounts.FirstOrDefault(Function(x) x.lid = lid)
+        Dim a As accountClass = FindAccount(lid)
         If a Is Nothing Then Throw New ArgumentException("ACCOUNT NOT FOUND " & lid)
         a.Balance += amount
         Return a.Balance
