@@ -193,16 +193,22 @@ Partial Public Class TermComsMain
                 Else
                     box(1).Focus()
                 End If
-            ' Chr(39) and Chr(40) step forward and Chr(37) and Chr(38) step back. Both wrap
+        End Select
+    End Sub
+
+    Private Sub b1_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles b1.KeyDown, b2.KeyDown, b3.KeyDown, b4.KeyDown, b5.KeyDown, b6.KeyDown, b7.KeyDown, b8.KeyDown, b9.KeyDown, b10.KeyDown, b11.KeyDown, b12.KeyDown, b13.KeyDown
+        Dim txb As Integer = CInt(CType(sender, Control).Tag)
+        Select Case e.KeyCode
+            ' Right and Down step forward and Left and Up step back. Both wrap
             ' between box 1 and box 13.
-            Case Chr(39), Chr(40)
+            Case Keys.Right, Keys.Down
                 txb = txb + 1
                 If txb > 13 Then
                     box(1).Focus()
                 Else
                     box(txb).Focus()
                 End If
-            Case Chr(37), Chr(38)
+            Case Keys.Left, Keys.Up
                 txb = txb - 1
                 If txb > 0 Then
                     box(txb).Focus()

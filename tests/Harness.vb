@@ -110,6 +110,10 @@ Public Class Harness
         GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New KeyPressEventArgs(ch)})
     End Sub
 
+    Public Shared Sub KeyDown(c As Control, k As Keys)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New KeyEventArgs(k)})
+    End Sub
+
     ''' <summary>Selects the list row with that text and clicks it.</summary>
     Public Sub Pick(list As ListBox, text As String)
         list.SelectedIndex = list.Items.IndexOf(text)

@@ -123,9 +123,11 @@ Public Class MainWindowTests
     Public Sub ArrowKeysStepThroughTheBoxesAndWrap()
         Using h As New Harness()
             h.Main.b13.Focus()
-            Harness.Key(h.Main.b13, Chr(39))
+            Harness.KeyDown(h.Main.b13, Keys.Right)
             Assert.True(h.Main.b1.Focused)
-            Harness.Key(h.Main.b1, Chr(38))
+            Harness.KeyDown(h.Main.b1, Keys.Up)
+            Assert.True(h.Main.b13.Focused)
+            Harness.Key(h.Main.b13, "'"c)
             Assert.True(h.Main.b13.Focused)
         End Using
     End Sub
