@@ -599,9 +599,9 @@ Partial Public Class TermComsMain
         Dim lid As Long
         For Each ser In lstTransactions.SelectedItems
             DisplayBet()
-            If qes.message(3, "CANCEL TICKET", "CANCEL " & lstTransactions.SelectedItem) = True Then
+            If qes.message(3, "CANCEL TICKET", "CANCEL " & ser) = True Then
                 trx = New IBN.Trans
-                nxt = lstTransactions.Items.IndexOf(lstTransactions.SelectedItem)
+                nxt = lstTransactions.Items.IndexOf(ser)
                 lid = CLng(tx.trx(nxt).lid)
                 dat = tx.trx(nxt).dat
                 trx = wsd.GetBetStatus(lid, dat, ser, True)

@@ -377,6 +377,8 @@ Public Class MainWindowTests
             h.Yes() : h.Yes()
             Harness.Click(h.Main.btnCancelBet)
             Assert.Equal({"Cancel", "Cancel"}, {Harness.Data.tickets(0).sts, Harness.Data.tickets(3).sts})
+            Assert.Equal({"CANCEL " & Harness.Data.tickets(0).tic, "CANCEL " & Harness.Data.tickets(3).tic}, h.Prompts.Skip(h.Prompts.Count - 2))
+            Assert.Equal({"Cancel", "Cancel"}, {TermComsMod.tx.trx(0).sts, TermComsMod.tx.trx(3).sts})
             h.AssertAnswered()
         End Using
     End Sub
