@@ -36,7 +36,8 @@ Partial Class Question
         'labText
         '
         Me.labText.Location = New System.Drawing.Point(12, 9)
-        Me.labText.Size = New System.Drawing.Size(336, 90)
+        Me.labText.Size = New System.Drawing.Size(336, 160)
+        Me.labText.UseMnemonic = False
         Me.labText.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'pnlLogin
@@ -47,7 +48,7 @@ Partial Class Question
         Me.pnlLogin.Controls.Add(Me.txtUser)
         Me.pnlLogin.Controls.Add(Me.Label3)
         Me.pnlLogin.Controls.Add(Me.txtPass)
-        Me.pnlLogin.Location = New System.Drawing.Point(12, 102)
+        Me.pnlLogin.Location = New System.Drawing.Point(12, 172)
         Me.pnlLogin.Size = New System.Drawing.Size(336, 84)
         Me.Label1.Location = New System.Drawing.Point(0, 3)
         Me.Label1.Size = New System.Drawing.Size(100, 20)
@@ -68,26 +69,26 @@ Partial Class Question
         '
         'txtText
         '
-        Me.txtText.Location = New System.Drawing.Point(12, 130)
+        Me.txtText.Location = New System.Drawing.Point(12, 200)
         Me.txtText.Size = New System.Drawing.Size(336, 20)
         '
         'btnOK
         '
         Me.btnOK.DialogResult = System.Windows.Forms.DialogResult.OK
-        Me.btnOK.Location = New System.Drawing.Point(60, 196)
+        Me.btnOK.Location = New System.Drawing.Point(60, 266)
         Me.btnOK.Size = New System.Drawing.Size(110, 30)
         '
         'btnCancel
         '
         Me.btnCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.btnCancel.Location = New System.Drawing.Point(190, 196)
+        Me.btnCancel.Location = New System.Drawing.Point(190, 266)
         Me.btnCancel.Size = New System.Drawing.Size(110, 30)
         '
         'Question
         '
         Me.AcceptButton = Me.btnOK
         Me.CancelButton = Me.btnCancel
-        Me.ClientSize = New System.Drawing.Size(360, 238)
+        Me.ClientSize = New System.Drawing.Size(360, 308)
         Me.Controls.Add(Me.labText)
         Me.Controls.Add(Me.pnlLogin)
         Me.Controls.Add(Me.txtText)

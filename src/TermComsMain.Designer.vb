@@ -106,7 +106,7 @@ Partial Class TermComsMain
         'grpSelection
         '
         Me.grpSelection = New System.Windows.Forms.GroupBox()
-        Place(Me, Me.grpSelection, 5, 610, 330, 250, "SELECTION")
+        Place(Me, Me.grpSelection, 5, 610, 330, 266, "SELECTION")
         Me.lstInfo = New System.Windows.Forms.ListView()
         Me.ColumnHeader9 = New System.Windows.Forms.ColumnHeader()
         Me.ColumnHeader10 = New System.Windows.Forms.ColumnHeader()
@@ -124,7 +124,7 @@ Partial Class TermComsMain
         Me.labInactive = New System.Windows.Forms.Label()
         Place(Me.grpSelection, Me.labInactive, 10, 200, 310, 20)
         Me.labError = New System.Windows.Forms.Label()
-        Place(Me.grpSelection, Me.labError, 10, 222, 310, 22)
+        Place(Me.grpSelection, Me.labError, 10, 222, 310, 38)
         Me.labError.ForeColor = System.Drawing.Color.Red
         '
         'grpEdit
@@ -425,7 +425,7 @@ Partial Class TermComsMain
         '
         'TermComsMain
         '
-        Me.ClientSize = New System.Drawing.Size(1595, 865)
+        Me.ClientSize = New System.Drawing.Size(1595, 881)
         Me.Name = "TermComsMain"
         Me.Text = "TermComsDORLERIA"
         Me.ResumeLayout(False)

@@ -114,6 +114,11 @@ Public Class Harness
         GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New KeyEventArgs(k)})
     End Sub
 
+    ''' <summary>The label's text, wrapped to its width, is no taller than the label.</summary>
+    Public Shared Function Fits(l As Label) As Boolean
+        Return TextRenderer.MeasureText(l.Text, l.Font, New Drawing.Size(l.Width, 0), TextFormatFlags.WordBreak).Height <= l.Height
+    End Function
+
     ''' <summary>Selects the list row with that text and clicks it.</summary>
     Public Sub Pick(list As ListBox, text As String)
         list.SelectedIndex = list.Items.IndexOf(text)

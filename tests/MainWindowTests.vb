@@ -222,9 +222,16 @@ Public Class MainWindowTests
     <Fact>
     Public Sub ResetCommunityAfterYes()
         Using h As New Harness()
-            h.Yes()
+            Dim q As Question = Nothing
+            h.Answer(Of Question)(Sub(f)
+                                      q = f
+                                      Assert.True(Harness.Fits(f.labText))
+                                      f.btnOK.PerformClick()
+                                  End Sub)
             Harness.Click(h.Main.btnResetCMY)
             Assert.StartsWith("RESET COMMUNITY||1. SUSPEND BETTING", h.Prompts.Last())
+            Assert.False(q.labText.UseMnemonic)
+            Assert.True(q.labText.Bottom <= Math.Min(q.pnlLogin.Top, Math.Min(q.txtText.Top, q.btnOK.Top)))
             Assert.Equal("", h.Main.labError.Text)
         End Using
     End Sub

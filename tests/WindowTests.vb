@@ -52,6 +52,8 @@ Public Class WindowTests
         Using h As New Harness()
             Harness.Click(h.Main.btnExchangeRates)
             Assert.Equal("SELECT ORGANIZATION.    LOCAL ORGANIZATIONAL RATES REQUIRED.", h.Main.labError.Text)
+            Assert.True(Harness.Fits(h.Main.labError))
+            Assert.True(h.Main.labError.Bottom <= h.Main.grpSelection.ClientSize.Height)
             h.Pick(h.Main.lstOrg, "IBN Euro")
             Harness.Click(h.Main.btnTaxRates)
             Assert.Equal("SELECT ORGANIZATION / GROUP    LOCAL ORGANIZATIONAL RATES REQUIRED", h.Main.labError.Text)
