@@ -407,10 +407,13 @@ Public Class MainWindowTests
             Assert.Equal("northbar1", ua.txtUser.Text)
             ua.txtCity.Text = "Harbour"
             ua.txtVIP.Text = "True"
+            ua.txtFee.Text = "abc"
             ua.btnClose.PerformClick()
             Dim acc As accountClass = Harness.Data.accounts.First(Function(a) a.lid = 100101)
             Assert.Equal("Harbour", acc.city)
             Assert.True(acc.VIP)
+            Assert.Equal("BAD VALUE abc FOR fee", ua.labError.Text)
+            Assert.Equal(0.0, acc.Fee)
         End Using
     End Sub
 

@@ -267,7 +267,11 @@ Public Class Store
         If p.PropertyType Is GetType(Boolean) Then
             p.SetValue(a, value = "1")
         Else
-            p.SetValue(a, Convert.ChangeType(value, p.PropertyType, Globalization.CultureInfo.InvariantCulture))
+            Try
+                p.SetValue(a, Convert.ChangeType(value, p.PropertyType, Globalization.CultureInfo.InvariantCulture))
+            Catch ex As Exception When TypeOf ex Is FormatException OrElse TypeOf ex Is OverflowException
+                Return "BAD VALUE " & value & " FOR " & field
+            End Try
         End If
         Return "success"
     End Function
