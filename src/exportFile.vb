@@ -1,10 +1,16 @@
 Imports System.IO
 
 ''' <summary>Writes the tickets of the main window's selection from sDt to eDt to a file in the
-''' export path: tab-separated .xls when exportStyle is XLS, else comma-separated .csv.</summary>
+''' folder typed, kept as the export path: tab-separated .xls when exportStyle is XLS, else
+''' comma-separated .csv.</summary>
 Public Class exportFile
+    Private Sub exportFile_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        txtFolder.Text = My.Settings.exportPath
+    End Sub
+
     Private Sub btnExport_Click(sender As Object, e As EventArgs) Handles btnExport.Click
         Try
+            My.Settings.exportPath = txtFolder.Text
             Dim xls As Boolean = My.Settings.exportStyle.ToUpper = "XLS"
             Dim sep As String = If(xls, vbTab, ",")
             Dim t As IBN.Trans = wsd.GetEditTransactions(lid, org, grp, sDt, eDt, "", "", 0, 0, "0")

@@ -156,13 +156,15 @@ Public Class WindowTests
     Public Sub ExportTheSelectionsTickets()
         Using h As New Harness()
             Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "export-test")
-            Global.TermComsDORLERIA.My.MySettings.Default.exportPath = dir
             h.SelectVenue("IBN Main", "North Bar", "North Bar 1")
             h.Main.dtpStart.Value = #12/14/2026#
             h.Main.dtpEnd.Value = #12/16/2026#
             Harness.Click(h.Main.btnExportReport)
             Dim f As exportFile = Opened(Of exportFile)()
+            Assert.Equal(Global.TermComsDORLERIA.My.MySettings.Default.exportPath, f.txtFolder.Text)
+            f.txtFolder.Text = dir
             f.btnExport.PerformClick()
+            Assert.Equal(dir, Global.TermComsDORLERIA.My.MySettings.Default.exportPath)
             Dim lines As String() = IO.File.ReadAllLines(IO.Path.Combine(dir, "exportTransactions_2026-12-14_2026-12-16.xls"))
             Assert.Equal("TICKET" & vbTab & "DATE", lines(0).Substring(0, 11))
             Assert.Equal(Harness.Data.tickets.Where(Function(t) t.lid = 100101).Count() + 1, lines.Length)
