@@ -15,7 +15,9 @@ Public Class formTellerLogin
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
         If lstVenues.SelectedIndex < 0 Then labResult.Text = "SELECT A VENUE" : Exit Sub
         Dim v As IBN.veninfo = cy.org(odx).grp(gdx).ven(lstVenues.SelectedIndex)
-        Dim result As String = wsd.AddPinMap(v.lid, txtAccount.Text.Trim, txtPin.Text.Trim)
+        Dim result As String = wsd.UpdateVenue(New IBN.Venue With {.lid = v.lid, .org = v.org, .grp = v.grp, .ven = v.ven, .typ = v.typ, .bal = v.bal, .cid = v.cid,
+            .acc = txtAccount.Text.Trim, .pin = txtPin.Text.Trim, .job = v.job, .tx1 = v.tx1, .tx2 = v.tx2, .flg = v.flg})
+        If result = "success" Then result = wsd.AddPinMap(v.lid, txtAccount.Text.Trim, txtPin.Text.Trim)
         labResult.Text = result
         If result = "success" Then
             v.acc = txtAccount.Text.Trim

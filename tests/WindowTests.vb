@@ -101,12 +101,15 @@ Public Class WindowTests
             Assert.False(h.Main.balanceTimer.Enabled)
             Dim f As formTellerLogin = Opened(Of formTellerLogin)()
             f.lstVenues.SelectedIndex = 1
+            f.txtAccount.Text = "TL100102"
             f.txtPin.Text = "7777"
             f.btnSave.PerformClick()
-            Assert.Equal(100102L, Harness.Data.PinMap("AC100102|7777"))
-            Assert.Equal("7777", TermComsMod.cy.org(0).grp(1).ven(1).pin)
+            Assert.Equal(100102L, Harness.Data.PinMap("TL100102|7777"))
             f.Close()
             Assert.True(h.Main.balanceTimer.Enabled)
+            Harness.Click(h.Main.btnCmy)
+            h.SelectVenue("IBN Main", "North Bar", "North Bar 2")
+            Assert.Equal({"TL100102", "7777"}, {h.Main.b8.Text, h.Main.b9.Text})
         End Using
     End Sub
 
