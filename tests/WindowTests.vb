@@ -38,12 +38,16 @@ Public Class WindowTests
                                               f.btnTransfer.PerformClick()
                                               shown.Add(f.labResult.Text)
                                               f.txtAmount.Text = "250"
+                                              f.txtTo.Text = "999999"
+                                              f.btnTransfer.PerformClick()
+                                              shown.Add(f.labResult.Text)
+                                              f.txtTo.Text = "100101"
                                               f.btnTransfer.PerformClick()
                                               shown.Add(f.labResult.Text)
                                               f.Close()
                                           End Sub)
             Harness.Click(h.Main.btnTranferFunds)
-            Assert.Equal({"ENTER AN AMOUNT ABOVE 0", "FROM BALANCE 24,750.00    TO BALANCE 250.00"}, shown)
+            Assert.Equal({"ENTER AN AMOUNT ABOVE 0", "ACCOUNT NOT FOUND 999999", "FROM BALANCE 24,750.00    TO BALANCE 250.00"}, shown)
         End Using
     End Sub
 
