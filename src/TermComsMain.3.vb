@@ -166,7 +166,7 @@ Partial Public Class TermComsMain
                 usr = qes.userOut.ToUpper
                 pss = qes.passOut
 
-                wsd.Url = "http://" + cmy + ".wagerhost.example/ws" + cmy + ".asmx"
+                wsd.Url = "http://" + Uri.EscapeDataString(cmy) + ".wagerhost.example/ws" + Uri.EscapeDataString(cmy) + ".asmx"
 
                 Dim ui As New UserInfo
                 ui = wsd.GetUserStatus(usr, pss)
@@ -284,6 +284,8 @@ Partial Public Class TermComsMain
             End If
         Catch ex As Exception
             aStr = "COMMUNITY LOGIN FAILED.!||TRY AGAIN.?"
+            qes.message(3, "TermComsDORLERIA LOGIN", aStr)
+            GetCmy()
         End Try
 
     End Sub

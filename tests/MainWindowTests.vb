@@ -52,12 +52,15 @@ Public Class MainWindowTests
             h.Login("IBN", "manager", "wrong") : h.Yes()
             h.Login("IBN", "nobody", "secret1") : h.Yes()
             h.Login("IBN", "clerk", "secret2") : h.Yes()
+            ' A community that isn't a plain name can't make the password go to another host.
+            h.Login("EVIL.EXAMPLE/WSX#", "manager", "secret1") : h.Yes()
             h.Login("IBN", "manager", "secret1")
             h.Start()
             Assert.Equal("USER NOT FOUND / PASSWORD INCORRECT", h.Prompts(1))
             Assert.Equal("USER NOT FOUND / PASSWORD INCORRECT", h.Prompts(3))
             Assert.Equal("UNATHORIZED USER||LEVEL 2|CONTACT HIGHER AUTHORITY", h.Prompts(5))
-            Assert.Equal(7, h.Prompts.Count)
+            Assert.Equal("COMMUNITY LOGIN FAILED.!||TRY AGAIN.?", h.Prompts(7))
+            Assert.Equal(9, h.Prompts.Count)
             Assert.Equal(2, h.Main.lstOrg.Items.Count)
         End Using
     End Sub
