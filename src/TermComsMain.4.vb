@@ -61,9 +61,8 @@ Partial Public Class TermComsMain
             newVen.flg = Integer.Parse(box(13).Text)
 
             strSts = wsd.UpdateVenue(newVen)
-            ' The status checked below comes from AddPinMap; the UpdateVenue result is replaced by
-            ' it.
-            strSts = wsd.AddPinMap(newVen.lid, newVen.acc, newVen.pin)
+            ' The pin map is sent only once the venue is stored, so either failure is shown below.
+            If strSts = "success" Then strSts = wsd.AddPinMap(newVen.lid, newVen.acc, newVen.pin)
             If strSts = "success" Then
                 vx = cy.org(odx).grp(gdx).ven(vdx)
                 vx.lid = newVen.lid
