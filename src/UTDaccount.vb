@@ -68,8 +68,8 @@ Public Class UTDaccount
 
     End Sub
     ''' <summary>
-    ''' Sends one field to the service. Any reply other than "success" is shown in labError, and a
-    ''' later failure overwrites an earlier one, so only the last error stays visible.
+    ''' Sends one field to the service. Any reply other than "success" is shown in a prompt, since the
+    ''' form is closing, and kept in labError.
     ''' </summary>
     Private Sub updateTable(a As String, b As String)
         Dim m As String = ""
@@ -77,6 +77,7 @@ Public Class UTDaccount
         m = wsd.UpdateAccountROS(lid, a, b)
         If m <> "success" Then
             labError.Text = m
+            qes.message(3, "ACCOUNT UPDATE ERROR", m)
         End If
 
     End Sub

@@ -411,7 +411,9 @@ Public Class MainWindowTests
             ua.txtCity.Text = "Harbour"
             ua.txtVIP.Text = "True"
             ua.txtFee.Text = "abc"
+            h.Yes()
             ua.btnClose.PerformClick()
+            Assert.Equal("BAD VALUE abc FOR fee", h.Prompts.Last())
             Dim acc As accountClass = Harness.Data.accounts.First(Function(a) a.lid = 100101)
             Assert.Equal("Harbour", acc.city)
             Assert.True(acc.VIP)
