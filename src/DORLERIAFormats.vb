@@ -17,6 +17,7 @@ Public Class DORLERIAFormats
         Dim fileList() As String
         fileList = wsd.populateUTDxmlFiles
         Dim fileName As String
+        lstZipFiles.Items.Clear()
         For Each fileName In fileList
             lstZipFiles.Items.Add(fileName)
         Next
@@ -45,9 +46,9 @@ Public Class DORLERIAFormats
             Cursor.Current = Cursors.WaitCursor
             For Each LvItm In lstZipFiles.SelectedItems
                 Dim strSource As String = "ftp://ftp.files.example/FTPutd/" & LvItm.Text
-                Dim myData As Byte() = myWebClient.DownloadData(strSource)
 
                 Try
+                    Dim myData As Byte() = myWebClient.DownloadData(strSource)
                     Dim fs As System.IO.FileStream = _
                             System.IO.File.Create("C:\\UTDfiles\" & LvItm.Text)
                     fs.Write(myData, 0, myData.Length)
