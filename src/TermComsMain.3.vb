@@ -436,8 +436,8 @@ Partial Public Class TermComsMain
     Sub updateListVenues(lid As Long, nam As String)
         Dim x As Integer
         For x = 0 To lstVen.Items.Count - 1
-            If lstVen.Items(x).Tag = lid Then
-                lstVen.Items(x).SubItems(1).Text = nam
+            If lstVen.Items(x).SubItems(1).Text = lid.ToString Then
+                lstVen.Items(x).Text = nam
             End If
         Next
     End Sub

@@ -284,8 +284,7 @@ Partial Public Class TermComsMain
             Try
                 ' CInt throws on non-numeric race text, which is reported as not confirmed.
                 sts = wsd.notifyRaceOfficial(cmy, tid, CInt(rac))
-                ' The label shows the module-level tid, not the local one sent above.
-                labError.Text = "NOTIFY RACE OFFICIAL    " & cmy & "-" & TermComsMod.tid & "-" & rac & " " & sts
+                labError.Text = "NOTIFY RACE OFFICIAL    " & cmy & "-" & tid & "-" & rac & " " & sts
             Catch ex As Exception
                 PlaySimpleSound()
                 labError.Text = "NOTIFY RACE OFFICIAL    NOT CONFIRMED, " & ex.Message
@@ -557,8 +556,8 @@ Partial Public Class TermComsMain
                     If rat > 0 Then trx.wtx = Math.Round((rat * trx.pay), 2)
                 End If
                 trx.cdt = Date.Now.ToString("yyyy-MM-dd")
-                ' "hh" is the 12-hour clock with no AM/PM marker, so 14:05 is stored as "02:05".
-                trx.ctm = Date.Now.ToString("hh:mm")
+                ' "HH" is the 24-hour clock, so 14:05 is stored as "14:05".
+                trx.ctm = Date.Now.ToString("HH:mm")
                 trx.flg = flg
 
                 ' The edit is recorded against the terminal and venue that took the bet, not the

@@ -469,9 +469,10 @@ Partial Public Class TermComsMain
                             ' venues with an empty account or pin are skipped as well as unset
                             ' ones.
                             If .org(o).grp(g).ven(v).lid > 0 And .org(o).grp(g).ven(v).acc <> Nothing And .org(o).grp(g).ven(v).pin <> Nothing Then
-                                ' ud is overwritten on every call, so the loop carries on to the
-                                ' remaining venues whatever each call returns.
+                                ' The loop carries on to the remaining venues whatever each call
+                                ' returns; the error line shows the last failure.
                                 ud = wsd.AddPinMap(.org(o).grp(g).ven(v).lid, .org(o).grp(g).ven(v).acc, .org(o).grp(g).ven(v).pin)
+                                If ud <> "success" Then displayErrorMessage("REBUILD PINMAP ERROR " & ud)
                             End If
                         Next
                     End If
