@@ -1,4 +1,4 @@
-''' <summary>Only the type of a field of TermComsMain; no job opens it.</summary>
+''' <summary>Only the type of a field of TermComsMain; nothing opens it.</summary>
 Public Class SetPots
     Inherits System.Windows.Forms.Form
 End Class

@@ -1,6 +1,6 @@
 Imports TermComsDORLERIA.IBN
 
-''' <summary>Jobs 1 to 26: the main window against the stand-in host, from the login on.</summary>
+''' <summary>The main window against the stand-in host, from the login on.</summary>
 Public Class MainWindowTests
 
     Private Shared Function Venue(lid As Long) As veninfo

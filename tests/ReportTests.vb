@@ -1,6 +1,6 @@
 Imports iTextSharp.text.pdf
 
-''' <summary>Jobs 27 to 38: each report through its button, the dates answered in Calendar, read
+''' <summary>Each report through its button, the dates answered in Calendar, read
 ''' back from its PDF.</summary>
 Public Class ReportTests
 

@@ -1,6 +1,6 @@
 Imports TermComsDORLERIA.IBN
 
-''' <summary>Jobs 39 to 48: each tool window opened through its button, against the stand-in host.</summary>
+''' <summary>Each tool window opened through its button, against the stand-in host.</summary>
 Public Class WindowTests
 
     Private Shared Function Opened(Of T As Form)() As T
