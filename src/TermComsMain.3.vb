@@ -144,8 +144,6 @@ Partial Public Class TermComsMain
 
     Private Sub GetCmy()
 
-        Dim i As Integer = 0
-
         Dim aStr As String = ""
         Dim usr As String = ""
         Dim pss As String = ""
@@ -168,8 +166,7 @@ Partial Public Class TermComsMain
 
                 wsd.Url = "http://" + Uri.EscapeDataString(cmy) + ".wagerhost.example/ws" + Uri.EscapeDataString(cmy) + ".asmx"
 
-                Dim ui As New UserInfo
-                ui = wsd.GetUserStatus(usr, pss)
+                Dim ui As UserInfo = wsd.GetUserStatus(usr, pss)
                 manager = ui.nam
                 managerLevel = ui.lev
                 If ui.exm <> "success" Then
@@ -224,7 +221,7 @@ Partial Public Class TermComsMain
                 If cmy.ToLower <> "ibn" Then btnTranferFunds.Text = Nothing
 
                 cal = New Calendar()
-                idleSec = CInt(cy.org(0).grp(0).idl)
+                idleSec = cy.org(0).grp(0).idl
                 Me.InactivityTimer.Interval = 1000
                 Me.InactivityTimer.Start()
                 balanceTimer.Start()
@@ -238,8 +235,6 @@ Partial Public Class TermComsMain
                     version = " DEVELOMPMENT"
                 End If
                 hub = "United Tote"
-
-                Dim CodePurpose As String = String.Empty
 
                 Me.Text = "TermComsDORLERIA WASP Version " & version & _
                           "     HUB:- " & hub & _
@@ -427,8 +422,7 @@ Partial Public Class TermComsMain
             DisplayGrp()
 
         Catch ex As Exception
-            Dim msg As String = ex.Message
-            displayErrorMessage(msg)
+            displayErrorMessage(ex.Message)
         End Try
 
     End Sub
@@ -462,7 +456,7 @@ Partial Public Class TermComsMain
             gdx = GetGdx(grp)
 
             exx = cy.org(odx).grp(gdx).exx
-            idleSec = CInt(cy.org(odx).grp(gdx).idl)
+            idleSec = cy.org(odx).grp(gdx).idl
             DisplayVen()
 
         Catch ex As Exception
@@ -504,8 +498,7 @@ Partial Public Class TermComsMain
                 box(5).Text = v.typ
 
                 If cmy <> "PYDG" Then
-                    Dim at As New accountStatus
-                    at = wsd.GetBalance(lid)
+                    Dim at As accountStatus = wsd.GetBalance(lid)
                     box(6).Text = at.bal.ToString("N")
                 End If
 
@@ -516,8 +509,6 @@ Partial Public Class TermComsMain
                 box(11).Text = v.tx1
                 box(12).Text = v.tx2
                 box(13).Text = v.flg.ToString
-
-                v = Nothing
 
                 btnSave.BackColor = Color.DarkGreen
                 VenChanged = False

@@ -74,13 +74,12 @@ Partial Public Class TermComsMain
                 vx.cid = newVen.cid
                 vx.acc = newVen.acc
                 vx.pin = newVen.pin
-                vx.pcc = CStr(0)
-                vx.ppn = CStr(0)
+                vx.pcc = "0"
+                vx.ppn = "0"
                 vx.job = newVen.job
                 vx.tx1 = newVen.tx1
                 vx.tx2 = newVen.tx2
                 vx.flg = newVen.flg
-                vx = Nothing
                 btnSave.BackColor = Color.DarkGreen
                 ' Clearing the flag makes a repeated save do nothing until the next edit.
                 VenChanged = False
@@ -199,7 +198,6 @@ Partial Public Class TermComsMain
 
     End Sub
     Private Sub ResetTerminalBalance()
-        Dim sts As String = String.Empty
         ' The button stays disabled during the call so it cannot be triggered twice. It is
         ' re-enabled even after Cancel or an error.
         btnRefreshBalance.Enabled = False
@@ -208,7 +206,7 @@ Partial Public Class TermComsMain
             ' This lets the colour change paint before the blocking service call.
             Application.DoEvents()
             Try
-                sts = wsd.setJobBalance()
+                wsd.setJobBalance()
             Catch ex As Exception
                 displayErrorMessage("REFRESH TERMINALS BALANCE:- " & ex.Message)
             End Try
@@ -216,7 +214,6 @@ Partial Public Class TermComsMain
         btnRefreshBalance.Enabled = True
     End Sub
     Private Sub ResetTermionalKeepAlive()
-        Dim sts As String = String.Empty
         ' The full community, organization, group and venue chain must be selected; only the
         ' selected terminal lid is reset.
         If cmy = "" Then displayErrorMessage("PLEASE SELECT A COMMUNITY FIRST") : Exit Sub
@@ -226,7 +223,7 @@ Partial Public Class TermComsMain
         btnKeepAlive.Enabled = False
         If qes.message(4, "TERMINAL KEEPALIVE", "RESET TERMINALS KEEPALIVE") = True Then
             Try
-                sts = CStr(wsd.ResetTermialKeepAlive(lid))
+                wsd.ResetTermialKeepAlive(lid)
             Catch ex As Exception
                 displayErrorMessage("RESET KEEPALIVE:- " & ex.Message)
             End Try
@@ -234,7 +231,6 @@ Partial Public Class TermComsMain
         btnKeepAlive.Enabled = True
     End Sub
     Private Sub ResetCmy()
-        Dim sts As String = String.Empty
         If cmy = "" Then displayErrorMessage("PLEASE SELECT A COMMUNITY FIRST") : Exit Sub
         btnResetCMY.Enabled = False
         If qes.message(4, "RESET COMMUNITY", "RESET COMMUNITY" & _
@@ -244,7 +240,7 @@ Partial Public Class TermComsMain
                        "||ALL TERMINALS WILL BE AFFECTED" & _
                        "|IN THE COMMUNITY = " & cmy) Then
             Try
-                sts = wsd.ResetCommunity(cmy, False)
+                wsd.ResetCommunity(cmy, False)
             Catch ex As Exception
                 displayErrorMessage("WARNING COMMUNITY RESET, NOT CONFIRMED:- " & ex.Message)
             End Try
@@ -252,7 +248,6 @@ Partial Public Class TermComsMain
         btnResetCMY.Enabled = True
     End Sub
     Private Sub ResetTid()
-        Dim sts As String = String.Empty
         ' The module-level tid is overwritten before validation, even if the reset is cancelled.
         tid = txtTid.Text.ToUpper
         If cmy = "" Then displayErrorMessage("PLEASE SELECT A COMMUNITY FIRST") : Exit Sub
@@ -262,7 +257,7 @@ Partial Public Class TermComsMain
             btnResetProgram.BackColor = Color.LightGreen
             Application.DoEvents()
             Try
-                sts = wsd.ResetProgram(tid)
+                wsd.ResetProgram(tid)
             Catch ex As Exception
                 displayErrorMessage("WARNING SYSTEM RESET, NOT CONFIRMED" & ex.Message)
             End Try
@@ -565,7 +560,6 @@ Partial Public Class TermComsMain
                 trx.ldx = tx.trx(stx).lid  'original bet terminal data
                 trx.vns = tx.trx(stx).ven
 
-                str = String.Empty
                 str = wsd.UpdateTransaction(trx)
                 If str <> "success" Then displayErrorMessage("BET EDIT, CHANGES WERE NOT RECORDED! " & str)
                 ClearBet()

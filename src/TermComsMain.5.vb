@@ -219,7 +219,6 @@ Partial Public Class TermComsMain
     End Sub
 
     Private Sub b1_TextChanged(sender As Object, e As System.EventArgs) Handles b1.TextChanged, b2.TextChanged, b3.TextChanged, b4.TextChanged, b5.TextChanged, b6.TextChanged, b7.TextChanged, b8.TextChanged, b9.TextChanged, b10.TextChanged, b11.TextChanged, b12.TextChanged, b13.TextChanged
-        Dim txb As Integer = CInt(CType(sender, Control).Tag)
         ' Any text change marks the venue as unsaved. The red Save button stays red until
         ' UpdateVenue runs.
         btnSave.BackColor = Color.Red
@@ -548,7 +547,6 @@ Partial Public Class TermComsMain
             displayErrorMessage("NO TRANACTIONS SELECTED")
         ElseIf qes.message(4, "FINALIZE TRANSACTIONS", "FINALIZE SELECTED TRANSACTIONS||ANY STS/FLG") = True Then
             Me.Cursor = Cursors.WaitCursor
-            ud = String.Empty
             For Each tr In lstTransactions.SelectedItems
                 ud = wsd.lstBetStatus(tr)
                 ' A failed serial is reported on its own and the loop goes on to the rest of the
@@ -574,7 +572,6 @@ Partial Public Class TermComsMain
 
     Private Sub btnResetTrack_Click(sender As System.Object, e As System.EventArgs) Handles btnResetTrack.Click
         Dim i As ListViewItem
-        Dim ud As String = Nothing
         labError.Text = Nothing
         If lstTid.SelectedItems.Count = 0 Then
             labError.Text = "SELECT TRACK"
@@ -583,7 +580,7 @@ Partial Public Class TermComsMain
         If qes.message(4, "RESET COMMUNITY", "RESET SELECTED TRACKS||CLEAR AND RE-POPULATE RACES, CURRENT RACE, STATUS, MTP") = False Then Exit Sub
         For Each i In lstTid.SelectedItems
             ' Each selected track is reset in turn, and the result of each call is not used.
-            ud = wsd.ResetProgram(i.Text)
+            wsd.ResetProgram(i.Text)
         Next
     End Sub
 
@@ -601,9 +598,8 @@ Partial Public Class TermComsMain
         For Each ser In lstTransactions.SelectedItems
             DisplayBet()
             If qes.message(3, "CANCEL TICKET", "CANCEL " & ser) = True Then
-                trx = New IBN.Trans
                 nxt = lstTransactions.Items.IndexOf(ser)
-                lid = CLng(tx.trx(nxt).lid)
+                lid = tx.trx(nxt).lid
                 dat = tx.trx(nxt).dat
                 trx = wsd.GetBetStatus(lid, dat, ser, True)
                 If trx.exm = "success" Then
@@ -624,7 +620,6 @@ Partial Public Class TermComsMain
         Dim ua As UTDaccount
         ' lid is 0 until a venue is clicked, and no account can be looked up without it.
         If lid = 0 Then Exit Sub
-        tmpAc = New IBN.accountClass
         tmpAc = wsd.AccountInfoROS(lid)
         If tmpAc.exm <> "success" Then
             labError.Text = tmpAc.exm

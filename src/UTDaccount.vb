@@ -72,9 +72,7 @@ Public Class UTDaccount
     ''' form is closing, and kept in labError.
     ''' </summary>
     Private Sub updateTable(a As String, b As String)
-        Dim m As String = ""
-        Dim wager As String = ""
-        m = wsd.UpdateAccountROS(lid, a, b)
+        Dim m As String = wsd.UpdateAccountROS(lid, a, b)
         If m <> "success" Then
             labError.Text = m
             qes.message(3, "ACCOUNT UPDATE ERROR", m)
