@@ -16,12 +16,12 @@ Public Class Reports
 
     Public Function displayTransactions(sDate As String, eDate As String) As String
         Return Write(My.Settings.transactionsReport, "TRANSACTIONS", sDate, eDate, {"TICKET", "DATE", "VENUE", "TRACK", "RACE", "BET", "AMOUNT", "PAID", "REFUND", "STATUS"},
-                     Function() Tickets(sDate, eDate).Select(Function(t) Row(t.tic, t.dat, t.ven, t.trk, t.rac, t.tps, M(t, t.amt), M(t, t.pay), M(t, t.rfd), t.sts)))
+                     Function() Tickets(sDate, eDate).Select(Function(t) Row(t.tic, t.dat, t.ven, t.trk, t.rac, t.tps, Amount(t, t.amt), Amount(t, t.pay), Amount(t, t.rfd), t.sts)))
     End Function
 
     Public Function displayOuts(sDate As String, eDate As String) As String
         Return Write("outs", "OUTS", sDate, eDate, {"TICKET", "DATE", "VENUE", "TRACK", "RACE", "BET", "AMOUNT", "PAID"},
-                     Function() Tickets(sDate, eDate).Where(Function(t) t.sts.ToUpper() = "WON" AndAlso t.flg <> 3).Select(Function(t) Row(t.tic, t.dat, t.ven, t.trk, t.rac, t.tps, M(t, t.amt), M(t, t.pay))))
+                     Function() Tickets(sDate, eDate).Where(Function(t) t.sts.ToUpper() = "WON" AndAlso t.flg <> 3).Select(Function(t) Row(t.tic, t.dat, t.ven, t.trk, t.rac, t.tps, Amount(t, t.amt), Amount(t, t.pay))))
     End Function
 
     Public Function displayVenueList(withAccPin As Boolean) As String
@@ -41,14 +41,14 @@ Public Class Reports
 
     Public Function displayBetView(sDate As String, eDate As String) As String
         Return Write(My.Settings.betsReport, "BET VIEW", sDate, eDate, {"TICKET", "VENUE", "TRACK", "RACE", "BET", "SELECTIONS", "AMOUNT"},
-                     Function() Tickets(sDate, eDate).Select(Function(t) Row(t.tic, t.ven, t.trk, t.rac, t.tps, t.txt.Replace(",WT,", " / "), M(t, t.amt))))
+                     Function() Tickets(sDate, eDate).Select(Function(t) Row(t.tic, t.ven, t.trk, t.rac, t.tps, t.txt.Replace(",WT,", " / "), Amount(t, t.amt))))
     End Function
 
     Public Function displayTaxes(sDate As String, eDate As String) As String
         Return Write("taxes", "TAXES", sDate, eDate, {"TICKET", "DATE", "VENUE", "PAID", "TAX"},
                      Function()
                          Dim taxed As transactioninfo() = Tickets(sDate, eDate).Where(Function(t) t.wtx > 0).ToArray()
-                         Return taxed.Select(Function(t) Row(t.tic, t.dat, t.ven, M(t, t.pay), M(t, t.wtx))).Concat(Sums(taxed, Function(t) "TOTAL", 0, 3, 6).Select(Function(r) Row(r(0), "", "", r(1), r(2))))
+                         Return taxed.Select(Function(t) Row(t.tic, t.dat, t.ven, Amount(t, t.pay), Amount(t, t.wtx))).Concat(Sums(taxed, Function(t) "TOTAL", 0, 3, 6).Select(Function(r) Row(r(0), "", "", r(1), r(2))))
                      End Function)
     End Function
 
@@ -72,7 +72,7 @@ Public Class Reports
 
     Public Function displayTransactionsVenue(sDate As String, eDate As String) As String
         Return Write("transactionsVenue", "TRANSACTIONS BY VENUE", sDate, eDate, {"VENUE", "TICKET", "DATE", "TRACK", "BET", "AMOUNT", "PAID", "REFUND"},
-                     Function() Tickets(sDate, eDate).GroupBy(Function(t) t.ven).SelectMany(Function(g) g.Select(Function(t) Row(t.ven, t.tic, t.dat, t.trk, t.tps, M(t, t.amt), M(t, t.pay), M(t, t.rfd))).Concat(
+                     Function() Tickets(sDate, eDate).GroupBy(Function(t) t.ven).SelectMany(Function(g) g.Select(Function(t) Row(t.ven, t.tic, t.dat, t.trk, t.tps, Amount(t, t.amt), Amount(t, t.pay), Amount(t, t.rfd))).Concat(
                          Sums(g, Function(t) g.Key & " TOTAL", 0, 1, 2, 3, 4).Select(Function(r) Row(r(0), r(1), "", "", "", r(2), r(3), r(4))))))
     End Function
 
@@ -107,7 +107,7 @@ Public Class Reports
 
     ''' <summary>An amount in the report mode: as stored, local (the ticket's rate) or US dollar
     ''' (its organization's rate).</summary>
-    Private Shared Function M(t As transactioninfo, v As Double) As Double
+    Private Shared Function Amount(t As transactioninfo, v As Double) As Double
         Select Case ReportMode
             Case 1
                 Return v * t.exr
@@ -121,10 +121,10 @@ Public Class Reports
     ''' sale, of which the columns named are kept.</summary>
     Private Shared Function Sums(tk As IEnumerable(Of transactioninfo), key As Func(Of transactioninfo, String), ParamArray columns As Integer()) As IEnumerable(Of Object())
         Return tk.GroupBy(key).OrderBy(Function(g) g.Key).Select(Function(g)
-                                                                      Dim sales As Double = g.Sum(Function(t) M(t, t.amt))
-                                                                      Dim paid As Double = g.Sum(Function(t) M(t, t.pay))
-                                                                      Dim refunds As Double = g.Sum(Function(t) M(t, t.rfd))
-                                                                      Dim all As Object() = {g.Key, g.Count(), sales, paid, refunds, sales - paid - refunds, g.Sum(Function(t) M(t, t.wtx)), sales / g.Count()}
+                                                                      Dim sales As Double = g.Sum(Function(t) Amount(t, t.amt))
+                                                                      Dim paid As Double = g.Sum(Function(t) Amount(t, t.pay))
+                                                                      Dim refunds As Double = g.Sum(Function(t) Amount(t, t.rfd))
+                                                                      Dim all As Object() = {g.Key, g.Count(), sales, paid, refunds, sales - paid - refunds, g.Sum(Function(t) Amount(t, t.wtx)), sales / g.Count()}
                                                                       Return columns.Select(Function(c) all(c)).ToArray()
                                                                   End Function)
     End Function

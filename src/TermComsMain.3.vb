@@ -91,7 +91,7 @@ Partial Public Class TermComsMain
     End Sub
 
     Private Sub DeleteVenue()
-        Dim msg As String
+        Dim result As String
         Try
             labError.Text = Nothing
             If vdx < 0 Then
@@ -99,13 +99,13 @@ Partial Public Class TermComsMain
             End If
 
             If qes.message(4, "VENUE", "DELETE VENUE " & ven) Then
-                msg = wsd.DeleteVenue(lid)
-                If msg = "success" Then
+                result = wsd.DeleteVenue(lid)
+                If result = "success" Then
                     cy = wsd.GetCommunity(CmyName)
                     vdx = -1
                     DisplayVen()
                 Else
-                    qes.message(3, "DELETE VENUE ERROR", msg)
+                    qes.message(3, "DELETE VENUE ERROR", result)
                 End If
             End If
         Catch ex As Exception
@@ -115,7 +115,6 @@ Partial Public Class TermComsMain
 
     Sub DisplayVen()
         Dim itm As ListViewItem
-        Dim ven As String = ""
         Dim vx As Integer
         Try
             labError.Text = Nothing

@@ -392,7 +392,7 @@ Partial Public Class TermComsMain
 #Region "          EDIT BETS BY RECORD LOCATOR"
     Private Function LidExists(ByVal x As Long) As Boolean
         Dim a, b, c As Integer
-        Dim lid As Boolean = False
+        Dim found As Boolean = False
         Try
             ' nog, ngp and nvn are used as last indexes, not counts, so each loop includes its
             ' upper bound.
@@ -401,16 +401,16 @@ Partial Public Class TermComsMain
                     For c = 0 To cy.org(a).grp(b).nvn
                         ' Exit For leaves only the innermost loop; the flag is checked again to
                         ' leave the outer two.
-                        If cy.org(a).grp(b).ven(c).lid = x Then lid = True : Exit For
+                        If cy.org(a).grp(b).ven(c).lid = x Then found = True : Exit For
                     Next 'c
-                    If lid = True Then Exit For
+                    If found = True Then Exit For
                 Next 'b
-                If lid = True Then Exit For
+                If found = True Then Exit For
             Next 'a
         Catch ex As Exception
             displayErrorMessage("ERROR " & ex.Message)
         End Try
-        Return lid
+        Return found
     End Function
     Private Function NextLid() As Long
         Dim random As New Random
@@ -502,14 +502,14 @@ Partial Public Class TermComsMain
         txtRfd.Text = Nothing
     End Sub
     Private Sub UpdateTrx()
-        Dim rat As Single
+        Dim rate As Single
         Dim pay As Double
         Dim trx As IBN.transactioninfo
         Dim str As String
 
         Try
             If (org = "") Or (grp = "") Then qes.message(3, "UPDATE TRX", "SELECT AN ORGANIZATION/GROUP") : Exit Sub
-            rat = 0.0
+            rate = 0.0
             pay = 0
             trx = New IBN.transactioninfo
             labError.Text = Nothing
@@ -545,10 +545,10 @@ Partial Public Class TermComsMain
                     ' form-wide indexes.
                     odx = GetOdx(org)
                     gdx = GetGdx(grp)
-                    rat = cy.org(odx).grp(gdx).exx
+                    rate = cy.org(odx).grp(gdx).exx
                     ' The rate multiplies the payout and is rounded to cents; a rate of 0.03 on
                     ' 250.00 gives 7.50.
-                    If rat > 0 Then trx.wtx = Math.Round((rat * trx.pay), 2)
+                    If rate > 0 Then trx.wtx = Math.Round((rate * trx.pay), 2)
                 End If
                 trx.cdt = Date.Now.ToString("yyyy-MM-dd")
                 ' "HH" is the 24-hour clock, so 14:05 is stored as "14:05".

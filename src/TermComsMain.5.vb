@@ -721,12 +721,10 @@ Partial Public Class TermComsMain
         ' After the first tick the balance refreshes every 60 seconds, whatever interval the timer
         ' started with.
         balanceTimer.Interval = 60000
-        ' This local stx hides the form's selected-bet index, so the balance refresh never changes
-        ' which bet is selected.
-        Dim stx As New IBN.accountStatus
+        Dim bank As IBN.accountStatus
         ' bnk must parse as a Long. Otherwise this throws on every tick.
-        stx = wsd.GetBalance(Long.Parse(cy.org(odx).bnk.ToString))
-        labBank.Text = stx.bal.ToString("N")
+        bank = wsd.GetBalance(Long.Parse(cy.org(odx).bnk.ToString))
+        labBank.Text = bank.bal.ToString("N")
         Application.DoEvents()
     End Sub
 

@@ -21,10 +21,6 @@ Partial Public Class TermComsMain
     Private box() As TextBox
     Private tk As IBN.Tracks
     Private exp As exportFile
-    ''' <summary>
-    ''' Starts as Nothing rather than an empty string, so a check for "" alone will not catch an
-    ''' unset value.
-    ''' </summary>
     Private trk As String
     Private tdx As Integer
 

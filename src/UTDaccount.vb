@@ -71,8 +71,8 @@ Public Class UTDaccount
     ''' Sends one field to the service. Any reply other than "success" is shown in a prompt, since the
     ''' form is closing, and kept in labError.
     ''' </summary>
-    Private Sub updateTable(a As String, b As String)
-        Dim m As String = wsd.UpdateAccountROS(lid, a, b)
+    Private Sub updateTable(field As String, value As String)
+        Dim m As String = wsd.UpdateAccountROS(lid, field, value)
         If m <> "success" Then
             labError.Text = m
             qes.message(3, "ACCOUNT UPDATE ERROR", m)
