@@ -163,7 +163,7 @@ Partial Public Class TermComsMain
     Private Sub b1_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles b1.KeyPress, b2.KeyPress, b3.KeyPress, b4.KeyPress, b5.KeyPress, b6.KeyPress, b7.KeyPress, b8.KeyPress, b9.KeyPress, b10.KeyPress, b11.KeyPress, b12.KeyPress, b13.KeyPress
         Dim txb As Integer = CInt(CType(sender, Control).Tag)
         Select Case e.KeyChar
-            Case Chr(13)
+            Case ControlChars.Cr
                 Dim v As String = box(txb).Text
                 Select Case txb
                     Case 1
